@@ -1,0 +1,14 @@
+Namespace Appearance.Unique
+
+Partial Public Class DefaultVB
+	
+	'''<summary>
+	'''RadTabStrip1 control.
+	'''</summary>
+	'''<remarks>
+	'''Auto-generated field.
+	'''To modify move field declaration from designer file to code-behind file.
+	'''</remarks>
+	Protected RadTabStrip1 As Global.Telerik.WebControls.RadTabStrip
+End Class
+End Namespace
