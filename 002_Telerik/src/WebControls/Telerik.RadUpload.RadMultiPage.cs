@@ -66,3 +66,103 @@ namespace Telerik.WebControls
         }
     }
 }
+
+namespace Telerik.WebControls
+{
+    /// <summary>
+    /// Holds page views and shows the one at SelectedIndex; the others are rendered hidden so the
+    /// browser can switch to them. Its Controls hold the page views only.
+    /// </summary>
+    public class RadMultiPage : System.Web.UI.WebControls.WebControl
+    {
+        private PageViewCollection _pageViews;
+
+        public RadMultiPage() : base(HtmlTextWriterTag.Div)
+        {
+            _pageViews = new PageViewCollection(this);
+        }
+
+        /// <summary>
+        /// Raised on postback for each page view that code had added, once it is recreated with
+        /// its ID, so the page can fill it again; the index counts from the first such view.
+        /// </summary>
+        public event PageViewItemCreatedDelegate PageViewItemCreated;
+
+        public PageViewCollection PageViews
+        {
+            get { return _pageViews; }
+        }
+
+        public int SelectedIndex
+        {
+            get { return (int)(ViewState["SelectedIndex"] ?? -1); }
+            set
+            {
+                ViewState["SelectedIndex"] = value;
+                ApplyRenderSelectedPage();
+            }
+        }
+
+        internal void ApplyRenderSelectedPage()
+        {
+            for (int i = 0; i < PageViews.Count; i++)
+                PageViews[i].Shown = i == SelectedIndex;
+        }
+
+        protected override void AddParsedSubObject(object obj)
+        {
+            PageView view = obj as PageView;
+            if (view != null)
+            {
+                view.Declared = true;
+                PageViews.Add(view);
+            }
+        }
+
+        protected override object SaveViewState()
+        {
+            System.Collections.ArrayList addedIds = new System.Collections.ArrayList();
+            foreach (PageView view in PageViews)
+            {
+                if (!view.Declared)
+                    addedIds.Add(view.ID);
+            }
+            return new Pair(base.SaveViewState(), addedIds.ToArray(typeof(string)));
+        }
+
+        protected override void LoadViewState(object savedState)
+        {
+            Pair state = (Pair)savedState;
+            base.LoadViewState(state.First);
+            string[] addedIds = (string[])state.Second;
+            for (int i = 0; i < addedIds.Length; i++)
+            {
+                PageView view = new PageView();
+                view.ID = addedIds[i];
+                PageViews.Add(view);
+                if (PageViewItemCreated != null)
+                    PageViewItemCreated(view, i);
+            }
+            ApplyRenderSelectedPage();
+        }
+    }
+
+    /// <summary>
+    /// One page of a RadMultiPage; hidden while another page is selected.
+    /// </summary>
+    public class PageView : Control
+    {
+        internal bool Declared;
+        internal bool Shown;
+
+        protected override void Render(HtmlTextWriter writer)
+        {
+            writer.AddAttribute(HtmlTextWriterAttribute.Id, ClientID);
+            if (!Shown)
+                writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
+            writer.RenderBeginTag(HtmlTextWriterTag.Div);
+            RenderChildren(writer);
+            writer.RenderEndTag();
+        }
+    }
+}

@@ -58,10 +58,10 @@ Namespace Functionality.Alignment
 			' "VerticalSimple" and horizontal tabs get "Outlook". Any other item text leaves both
 			' as they were.
 			If selectedItemText = "Vertical" Then
-				RadTabStrip1.Orientation = Telerik.WebControls.RadTabStripOrientation.VerticalLeft
+				RadTabStrip1.Orientation = Telerik.WebControls.RadTabStripOrientation.VerticalLeftToRight
 				RadTabStrip1.Skin = "VerticalSimple"
 			ElseIf selectedItemText = "Horizontal" Then
-				RadTabStrip1.Orientation = Telerik.WebControls.RadTabStripOrientation.HorizontalTop
+				RadTabStrip1.Orientation = Telerik.WebControls.RadTabStripOrientation.HorizontalTopToBottom
 				RadTabStrip1.Skin = "Outlook"
 			End If
 		End Sub

@@ -72,12 +72,12 @@ namespace Telerik.TabStripExamplesCS.Functionality.Alignment
 		switch (Radiobuttonlist1.Items[Radiobuttonlist1.SelectedIndex].Text)
 		{
 			case ("Vertical"):
-				RadTabStrip1.Orientation = RadTabStripOrientation.VerticalLeft;
+				RadTabStrip1.Orientation = RadTabStripOrientation.VerticalLeftToRight;
 				RadTabStrip1.Skin = "VerticalSimple";
 
 				break;
 			case ("Horizontal"):
-				RadTabStrip1.Orientation = RadTabStripOrientation.HorizontalTop;
+				RadTabStrip1.Orientation = RadTabStripOrientation.HorizontalTopToBottom;
 				RadTabStrip1.Skin = "Outlook";
 				break;
 		}
