@@ -319,6 +319,9 @@ namespace Telerik.WebControls
 				for (int i = 0; i < selected.Length; i++)
 					containers[i].SelectedIndex = int.Parse(selected[i]);
 			}
+			RadMultiPage multiPage = MultiPage();
+			if (multiPage != null)
+				multiPage.SelectedIndex = SelectedIndex;
 			return false;
 		}
 
@@ -331,6 +334,8 @@ namespace Telerik.WebControls
 		/// </summary>
 		void IPostBackEventHandler.RaisePostBackEvent(string eventArgument)
 		{
+			if (CausesValidation)
+				Page.Validate();
 			if (TabClick != null)
 				TabClick(this, new TabStripEventArgs((Tab)Containers()[int.Parse(eventArgument)]));
 		}
@@ -345,29 +350,39 @@ namespace Telerik.WebControls
 
 		protected override void AddAttributesToRender(HtmlTextWriter writer)
 		{
-			writer.AddAttribute(HtmlTextWriterAttribute.Class, "RadTabStrip");
+			writer.AddAttribute(HtmlTextWriterAttribute.Class, string.Format("RadTabStrip RadTabStrip_{0} rts{1} rtsAlign{2}", Skin, Orientation, Align));
 			base.AddAttributesToRender(writer);
 		}
 
 		protected override void Render(HtmlTextWriter writer)
 		{
 			writer.Write("<link rel=\"stylesheet\" type=\"text/css\" href=\"{0}\" />", Page.ClientScript.GetWebResourceUrl(typeof(RadTabStrip), "Telerik.WebControls.RadTabStrip.css"));
+			writer.Write("<link rel=\"stylesheet\" type=\"text/css\" href=\"{0}\" />", ResolveUrl(SkinsPath + "/" + Skin + "/styles.css"));
 			base.Render(writer);
 			writer.Write("<script type=\"text/javascript\">window[\"{0}\"] = new RadTabStrip(\"{0}\", {1});</script>", ClientID, ClientOptions());
 		}
 
 		/// <summary>
 		/// One list a row, in the order of Containers: the root row, then each tab's row, shown
-		/// only while that tab and all above it are selected, so the browser can switch rows.
+		/// only while that tab and all above it are selected, so the browser can switch rows. The
+		/// root row sits between its scroll buttons, which the browser shows when it overflows.
 		/// </summary>
 		protected override void RenderContents(HtmlTextWriter writer)
 		{
+			const string previous = "<a class=\"rtsPrevious\" href=\"#\" style=\"display:none\">&lsaquo;</a>";
+			const string next = "<a class=\"rtsNext\" href=\"#\" style=\"display:none\">&rsaquo;</a>";
 			List<ITabContainer> containers = Containers();
 			for (int k = 0; k < containers.Count; k++)
 			{
 				ITabContainer container = containers[k];
 				if (container.Tabs.Count == 0)
 					continue;
+				if (k == 0)
+				{
+					writer.Write("<div class=\"rtsScroll\">");
+					writer.Write(ScrollButtonsPosition == ScrollButtonsPosition.Left ? previous + next : ScrollButtonsPosition == ScrollButtonsPosition.Middle ? previous : "");
+					writer.Write("<div class=\"rtsView\">");
+				}
 				writer.Write("<ul class=\"rtsRow\" data-k=\"{0}\"{1}>", k, IsShown(container) ? "" : " style=\"display:none\"");
 				for (int i = 0; i < container.Tabs.Count; i++)
 				{
@@ -378,6 +393,12 @@ namespace Telerik.WebControls
 						tab.NavigateUrl.Length > 0 ? HttpUtility.HtmlAttributeEncode(ResolveUrl(tab.NavigateUrl)) : "#", tab.Text);
 				}
 				writer.Write("</ul>");
+				if (k == 0)
+				{
+					writer.Write("</div>");
+					writer.Write(ScrollButtonsPosition == ScrollButtonsPosition.Right ? previous + next : ScrollButtonsPosition == ScrollButtonsPosition.Middle ? next : "");
+					writer.Write("</div>");
+				}
 			}
 			string[] selected = containers.ConvertAll(container => container.SelectedIndex.ToString()).ToArray();
 			writer.Write("<input type=\"hidden\" id=\"{0}_Selected\" name=\"{1}\" value=\"{2}\" />", ClientID, UniqueID, string.Join(",", selected));
@@ -389,9 +410,26 @@ namespace Telerik.WebControls
 			return tab == null || (tab.Owner.SelectedIndex == tab.Owner.Tabs.IndexOf(tab) && IsShown(tab.Owner));
 		}
 
+		private RadMultiPage MultiPage()
+		{
+			return MultiPageID.Length > 0 ? NamingContainer.FindControl(MultiPageID) as RadMultiPage : null;
+		}
+
 		private string ClientOptions()
 		{
-			return string.Format("{{uniqueId:\"{0}\",autoPostBack:{1}}}", UniqueID, AutoPostBack ? "true" : "false");
+			List<string> pageViews = new List<string>();
+			RadMultiPage multiPage = MultiPage();
+			if (multiPage != null)
+			{
+				foreach (PageView view in multiPage.PageViews)
+					pageViews.Add("\"" + view.ClientID + "\"");
+			}
+			return string.Format("{{uniqueId:\"{0}\",autoPostBack:{1},causesValidation:{2},perTabScrolling:{3},pageViews:[{4}],"
+				+ "events:{{MouseOver:\"{5}\",MouseOut:\"{6}\",TabSelecting:\"{7}\",TabSelected:\"{8}\",TabUnSelected:\"{9}\"}}}}",
+				UniqueID, AutoPostBack ? "true" : "false", CausesValidation ? "true" : "false", PerTabScrolling ? "true" : "false", string.Join(",", pageViews),
+				HttpUtility.JavaScriptStringEncode(OnClientMouseOver), HttpUtility.JavaScriptStringEncode(OnClientMouseOut),
+				HttpUtility.JavaScriptStringEncode(OnClientTabSelecting), HttpUtility.JavaScriptStringEncode(OnClientTabSelected),
+				HttpUtility.JavaScriptStringEncode(OnClientTabUnSelected));
 		}
 	}
 }
