@@ -73,6 +73,7 @@ namespace Telerik.WebControls
     /// Holds page views and shows the one at SelectedIndex; the others are rendered hidden so the
     /// browser can switch to them. Its Controls hold the page views only.
     /// </summary>
+    [ParseChildren(false), PersistChildren(true)]
     public class RadMultiPage : System.Web.UI.WebControls.WebControl
     {
         private PageViewCollection _pageViews;
@@ -161,7 +162,12 @@ namespace Telerik.WebControls
             if (!Shown)
                 writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
             writer.RenderBeginTag(HtmlTextWriterTag.Div);
+            // Without indentation: a multi-line text box writes its text after a new line, and
+            // the indent would become part of the text.
+            int indent = writer.Indent;
+            writer.Indent = 0;
             RenderChildren(writer);
+            writer.Indent = indent;
             writer.RenderEndTag();
         }
     }
