@@ -73,6 +73,7 @@ namespace Telerik.WebControls
     /// Holds page views and shows the one at SelectedIndex; the others are rendered hidden so the
     /// browser can switch to them. Its Controls hold the page views only.
     /// </summary>
+    [ParseChildren(false)]
     public class RadMultiPage : System.Web.UI.WebControls.WebControl
     {
         private PageViewCollection _pageViews;
