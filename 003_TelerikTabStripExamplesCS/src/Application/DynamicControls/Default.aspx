@@ -11,9 +11,7 @@
 		</radts:RadTabStrip>
 		<radts:RadMultiPage id="RadMultiPage1" runat="server" SelectedIndex="0">
 			<radts:PageView id="PageView1" runat="server">
-				<asp:Repeater id="BuildingSummary" runat="server" DataSource='<%# SampleData %>'>
-					<ItemTemplate><p><%# Eval("Name") %></p></ItemTemplate>
-				</asp:Repeater>
+				<asp:Repeater id="BuildingSummary" runat="server" />
 			</radts:PageView>
 		</radts:RadMultiPage>
 		<p><asp:Label id="PageContent" runat="server" /></p>
