@@ -58,7 +58,10 @@ namespace TabStripExamples.Tests
 			Assert.Equal(new[] { "*Personal|!Education|!Professional|!Motivation" }, Site.ShownRows(html, "RadTabStrip1"));
 			Assert.Equal("Page0", ShownViews(html));
 
-			Assert.Contains("Enter your first name.", _site.PostBack(page, html, "buttonNextPers", "Next", "textSecondName", "Lee", "textEmail", "ann@example.com"));
+			string refused = _site.PostBack(page, html, "buttonNextPers", "Next", "textSecondName", "Lee", "textEmail", "ann@example.com");
+			Assert.Contains("Enter your first name.", refused);
+			Assert.Equal(new[] { "*Personal|!Education|!Professional|!Motivation" }, Site.ShownRows(refused, "RadTabStrip1"));
+			Assert.Equal("Page0", ShownViews(refused));
 			html = _site.PostBack(page, html, "buttonNextPers", "Next", "textFirstName", "Ann", "textSecondName", "Lee", "textEmail", "ann@example.com");
 			Assert.DoesNotContain("Enter your", html);
 			Assert.Equal(new[] { "Personal|*Education|!Professional|!Motivation" }, Site.ShownRows(html, "RadTabStrip1"));

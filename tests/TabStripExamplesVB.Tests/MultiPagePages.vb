@@ -42,7 +42,10 @@ Public Class MultiPagePages
 		Assert.Equal({"*Personal|!Education|!Professional|!Motivation"}, Site.ShownRows(html, "RadTabStrip1"))
 		Assert.Equal("Page0", Views.ShownViews(html))
 
-		Assert.Contains("Enter your first name.", _site.PostBack(page, html, "buttonNextPers", "Next", "textSecondName", "Lee", "textEmail", "ann@example.com"))
+		Dim refused = _site.PostBack(page, html, "buttonNextPers", "Next", "textSecondName", "Lee", "textEmail", "ann@example.com")
+		Assert.Contains("Enter your first name.", refused)
+		Assert.Equal({"*Personal|!Education|!Professional|!Motivation"}, Site.ShownRows(refused, "RadTabStrip1"))
+		Assert.Equal("Page0", Views.ShownViews(refused))
 		html = _site.PostBack(page, html, "buttonNextPers", "Next", "textFirstName", "Ann", "textSecondName", "Lee", "textEmail", "ann@example.com")
 		Assert.DoesNotContain("Enter your", html)
 		Assert.Equal({"Personal|*Education|!Professional|!Motivation"}, Site.ShownRows(html, "RadTabStrip1"))

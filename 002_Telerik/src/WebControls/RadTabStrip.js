@@ -29,9 +29,10 @@ function RadTabStrip(id, options)
 
 RadTabStrip.prototype.Click = function (tab, e)
 {
-	if (!tab.Enabled || !tab.NavigateUrl)
+	var selected = this.SelectTab(tab);
+	if (!selected || !tab.NavigateUrl)
 		e.preventDefault();
-	if (this.SelectTab(tab) && this.Options.autoPostBack && !tab.NavigateUrl)
+	if (selected && this.Options.autoPostBack && !tab.NavigateUrl)
 		__doPostBack(this.Options.uniqueId, "" + tab.K);
 };
 

@@ -40,6 +40,7 @@ Namespace Application.CvWizard
 		''' Later steps stay disabled until reached.
 		''' </summary>
 		Private Sub buttonNextPers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttonNextPers.Click
+			If Not Page.IsValid Then Return
 			RadTabStrip1.SelectedIndex += 1
 			RadTabStrip1.SelectedTab.Enabled = True
 			' The multipage index moves in step with the tab index, so the shown page keeps

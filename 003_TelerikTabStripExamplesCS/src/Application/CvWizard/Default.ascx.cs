@@ -110,11 +110,13 @@ namespace Telerik.TabStripExamplesCS.Application.CvWizard
 		#endregion
 
 		/// <summary>
-		/// Moves to the next tab, enables it, then shows the matching page view. Tab index and page
-		/// view index must stay equal, so both are moved by one together.
+		/// Once the step is valid, moves to the next tab, enables it, then shows the matching page
+		/// view. Tab index and page view index must stay equal, so both are moved by one together.
 		/// </summary>
 		private void buttonNextPers_Click(object sender, System.EventArgs e)
 		{
+			if (!Page.IsValid)
+				return;
 			RadTabStrip1.SelectedIndex++;
 			// SelectedTab is the tab just moved to, so this enables the next step rather than the
 			// current one.
