@@ -23,7 +23,7 @@ Namespace Application.DynamicControls
 				Dim table As DataTable = CType(Page.Cache("CachedSampleData"), DataTable)
 				If (table Is Nothing) Then
 					'Prepare Provider
-					Dim da As New OleDbDataAdapter("SELECT * FROM Buildings", ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Server.MapPath("~/TabStrip/Data/data.mdb")))
+					Dim da As New OleDbDataAdapter("SELECT * FROM Buildings", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Server.MapPath("~/TabStrip/Data/data.mdb"))
 
 					'Prepare DataTable()
 					table = New DataTable()
@@ -57,7 +57,7 @@ Namespace Application.DynamicControls
 		Private Sub BindMultiPage()
 			' One page view is made per row, in row order, so page view i belongs to the tab bound
 			' from row i.
-			For i As Integer = 0 To (SampleData.Rows.Count) - 1
+			For i As Integer = 0 To SampleData.Rows.Count - 1
 				Dim pageView As New PageView()
 
 				' We cannot BindMultiPage() on every PostBack so we have to add control into PageView on every

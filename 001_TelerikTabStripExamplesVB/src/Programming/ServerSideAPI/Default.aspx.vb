@@ -25,7 +25,7 @@ Public Class DefaultVB
 		If (Not Page.IsPostBack) Then
 			' Builds root tabs "Tab 1" to "Tab 4", each with children "Tab 1.0" to "Tab 1.3".
 			For iter As Integer = 0 To 3
-				Dim root = CreateRootTab((iter + 1))
+				Dim root = CreateRootTab(iter + 1)
 				CreateChildren(root)
 			Next
 
